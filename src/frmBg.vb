@@ -90,7 +90,6 @@ Public Class frmBg
 
             '解放
             OrgImg.Dispose()
-            ThumbNailImg.Dispose()
 
         Next
 

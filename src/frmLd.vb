@@ -121,7 +121,6 @@ Public Class frmLd
             lsvFiles.Items.Add(lstrFile, lintCount)
             ' Disposing releases the file lock that Image.FromFile holds on the picture.
             lbmpSrc.Dispose()
-            lbmpThumb.Dispose()
         Next lintCount
 
     End Sub
