@@ -104,6 +104,22 @@ Public Class PadTests
     End Sub
 
     <Fact>
+    Public Sub Exec_StartsNscrExeInTheBaseFolder()
+        PstrBasePath = newFolder()
+        File.Copy(Path.Combine(Application.StartupPath, "nscr.exe"), Path.Combine(PstrBasePath, "nscr.exe"))
+        Dim lfrmPad As frmPad = showPad()
+
+        lfrmPad.doExecNSCRExe()
+
+        Dim lintWait As Integer
+        Do Until File.Exists(Path.Combine(PstrBasePath, "nscr.log")) Or lintWait > 50
+            Threading.Thread.Sleep(100)
+            lintWait += 1
+        Loop
+        Assert.True(File.Exists(Path.Combine(PstrBasePath, "nscr.log")))
+    End Sub
+
+    <Fact>
     Public Sub ReadmeAndAbout_ShowTheirText()
         Dim lfrmPad As frmPad = showPad()
         Dim lstrReadme As String = ""
