@@ -54,8 +54,8 @@ Public Class frmBGM
         dlgOpen.Filter = "MP3|*.MP3|MIDI|*.MID"
 
 
-        If PstrBackGroundPath <> "" Then
-            dlgOpen.InitialDirectory = PstrBackGroundPath
+        If PstrBGMPath <> "" Then
+            dlgOpen.InitialDirectory = PstrBGMPath
         End If
 
         lngRtn = dlgOpen.ShowDialog
@@ -167,6 +167,12 @@ Public Class frmBGM
         createCommand()
 
     End Sub
+    Private Sub txtBmpPath_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtBmpPath.TextChanged
+
+        createCommand()
+
+    End Sub
+
     Private Sub chkPath_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkPath.CheckedChanged
 
         createCommand()

@@ -123,8 +123,8 @@ Public Class DialogTests
 
     <Fact>
     Public Sub PathBox_GivesRelativePathOnlyWhenCheckedAndBaseIsInThePath()
-        Dim lobjForms() As Form = {New frmLd, New frmBg, New frmDwave}
-        Dim lstrCommands() As String = {"ld r,"":a;{0}"", 1", "bg ""{0}"",6,1000", "dwave 1, ""{0}"""}
+        Dim lobjForms() As Form = {New frmLd, New frmBg, New frmBGM, New frmDwave}
+        Dim lstrCommands() As String = {"ld r,"":a;{0}"", 1", "bg ""{0}"",6,1000", "bgm ""{0}""", "dwave 1, ""{0}"""}
         Dim lintCount As Integer
 
         For lintCount = 0 To lobjForms.Length - 1
