@@ -79,6 +79,7 @@ Public Class frmBg
         imlFile.ImageSize = New Size(WidthSize, HeightSize)
         lsvFiles.LargeImageList = imlFile
         lsvFiles.Items.Clear()
+        imlFile.Images.Clear()
 
         For iCnt = 0 To FstrPath.GetLength(0) - 1
             strFileName = System.IO.Path.GetFileName(FstrPath(iCnt))

@@ -110,6 +110,7 @@ Public Class frmLd
 
         lsvFiles.LargeImageList = imlFile
         lsvFiles.Items.Clear()
+        imlFile.Images.Clear()
 
         For lintCount = 0 To FstrPath.GetLength(0) - 1
             lstrFile = IO.Path.GetFileName(FstrPath(lintCount))

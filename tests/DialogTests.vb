@@ -69,6 +69,33 @@ Public Class DialogTests
     End Sub
 
     <Fact>
+    Public Sub InsertLdAndBg_ReopenedListShowsTheFolderPicturesNow()
+        PstrBustUpPath = newFolder()
+        PstrBackGroundPath = PstrBustUpPath
+        Dim lfrmPad As frmPad = showPad()
+        Dim lcolThumbs As New List(Of Color)
+
+        For Each lcolPicture As Color In {Color.Red, Color.Blue}
+            makeJpg(Path.Combine(PstrBustUpPath, "A.JPG"), 100, 100, lcolPicture)
+            withModal(AddressOf lfrmPad.doInsertLd, Sub(pForm)
+                                                        lcolThumbs.Add(thumbnailColor(frmLd.lsvFiles))
+                                                        frmLd.Cancel_Button.PerformClick()
+                                                    End Sub)
+            withModal(AddressOf lfrmPad.doInsertBg, Sub(pForm)
+                                                        lcolThumbs.Add(thumbnailColor(frmBg.lsvFiles))
+                                                        frmBg.Cancel_Button.PerformClick()
+                                                    End Sub)
+        Next
+
+        Assert.Equal({"red", "red", "blue", "blue"}, lcolThumbs.Select(Function(pColor) If(pColor.R > pColor.B, "red", "blue")))
+    End Sub
+
+    '最初の項目が一覧に表示している縮小画像の中央の色を返します
+    Private Function thumbnailColor(ByVal pList As ListView) As Color
+        Return CType(pList.LargeImageList.Images(pList.Items(0).ImageIndex), Bitmap).GetPixel(50, 50)
+    End Function
+
+    <Fact>
     Public Sub InsertBgm_ListsMp3OrMidiAndPreviewsThroughThePlayer()
         PstrBGMPath = newFolder()
         File.WriteAllText(Path.Combine(PstrBGMPath, "A.MP3"), "")

@@ -28,9 +28,10 @@ Public Module TestHelper
         Return lstrPath
     End Function
 
-    '指定の大きさの JPEG 画像を作成します
-    Public Sub makeJpg(ByVal pPath As String, ByVal pWidth As Integer, ByVal pHeight As Integer)
-        Using lbmp As New Bitmap(pWidth, pHeight)
+    '指定の大きさと色の JPEG 画像を作成します
+    Public Sub makeJpg(ByVal pPath As String, ByVal pWidth As Integer, ByVal pHeight As Integer, Optional ByVal pColor As Color = Nothing)
+        Using lbmp As New Bitmap(pWidth, pHeight), lgrp As Graphics = Graphics.FromImage(lbmp)
+            lgrp.Clear(pColor)
             lbmp.Save(pPath, Imaging.ImageFormat.Jpeg)
         End Using
     End Sub
