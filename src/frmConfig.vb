@@ -50,8 +50,9 @@ Public Class frmConfig
         PstrSEPath = txtSE.Text
         PintEncCode = getEncodeToRadioButton()
         PstrFontName = txtFontName.Text
-        ' Val reads only the leading number, so "12pt" saves 12 and non-numeric text saves 0.
-        PintFontSize = Val(txtFontSize.Text)
+        ' Val reads only the leading number, so "12pt" saves 12; text that gives no size of 1 or more
+        ' keeps the saved size.
+        If Val(txtFontSize.Text) >= 1 Then PintFontSize = Val(txtFontSize.Text)
 
     End Sub
 

@@ -80,7 +80,11 @@ Public Class frmDwave
         lstMIDIMP3.Items.Clear()
 
         'WAVE一覧のパスの取得
-        FstrPath = Directory.GetFiles(vstrBaseFolderPath, "*.WAV", SearchOption.AllDirectories)
+        Try
+            FstrPath = Directory.GetFiles(vstrBaseFolderPath, "*.WAV", SearchOption.AllDirectories)
+        Catch ex As Exception
+            FstrPath = New String() {}
+        End Try
 
 
         ' Subfolders are searched too, so the list shows bare names, and two entries can share a

@@ -104,7 +104,11 @@ Public Class frmLd
 
         ' The search goes into subfolders, and the order returned here sets the item and thumbnail
         ' indexes.
-        FstrPath = IO.Directory.GetFiles(lstrBasePath, "*.JPG", IO.SearchOption.AllDirectories)
+        Try
+            FstrPath = IO.Directory.GetFiles(lstrBasePath, "*.JPG", IO.SearchOption.AllDirectories)
+        Catch ex As Exception
+            FstrPath = New String() {}
+        End Try
 
         imlFile.ImageSize = New Size(lintBoxW, lintBoxH)
 

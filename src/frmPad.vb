@@ -124,6 +124,8 @@ Public Class frmPad
 
         '本文を消去
         txtBody.Text = ""
+        '本文が既に空で更新が起きない場合も、新規オープン中を解除します
+        FbooNewOpen = False
 
         '新規テキストに設定します
         FstrEditName = "新規テキスト"
@@ -227,13 +229,11 @@ Public Class frmPad
 
     '引数として渡されたパスをに保存します
     Public Function saveText(ByVal pPath As String) As Boolean
-        Dim stw As System.IO.StreamWriter
-
         '保存を行います
         Try
-            stw = New System.IO.StreamWriter(pPath, False, PencEncode)
-            stw.WriteLine(txtBody.Text)
-            stw.Close()
+            Using stw As New System.IO.StreamWriter(pPath, False, PencEncode)
+                stw.Write(txtBody.Text)
+            End Using
         Catch ex As Exception
             '失敗
             Return True
@@ -312,8 +312,6 @@ Public Class frmPad
 
     'ファイルの読み込みを行います
     Public Function openText(ByVal pPath As String) As Integer
-        Dim str As System.IO.StreamReader
-
         'ファイルの存在に対する検査を行います
         If FileExists(pPath) = False Then
             Return -1201
@@ -321,12 +319,15 @@ Public Class frmPad
 
         '読み込みを行います
         Try
-            str = New System.IO.StreamReader(pPath, PencEncode)
-            FbooNewOpen = True
-            txtBody.Text = str.ReadToEnd()
-            str.Close()
+            Using str As New System.IO.StreamReader(pPath, PencEncode)
+                FbooNewOpen = True
+                txtBody.Text = str.ReadToEnd()
+            End Using
         Catch ex As Exception
             Return -1299
+        Finally
+            '同じ文字列では本文の更新が起きないため、ここで戻します
+            FbooNewOpen = False
         End Try
 
         Return 0
@@ -563,11 +564,13 @@ Public Class frmPad
 #End Region
 
     Private Sub frmPad_Move(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Move
+        If Me.WindowState = FormWindowState.Minimized Then Exit Sub
         PlngLeft = Me.Left
         PlngTop = Me.Top
     End Sub
 
     Private Sub frmPad_SizeChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.SizeChanged
+        If Me.WindowState = FormWindowState.Minimized Then Exit Sub
         PlngWidth = Me.Width
         PlngHeight = Me.Height
     End Sub

@@ -149,6 +149,26 @@ Public Class DialogTests
     End Sub
 
     <Fact>
+    Public Sub InsertDialogs_OpenWithAnEmptyListWhenTheFolderIsGone()
+        PstrBustUpPath = Path.Combine(newFolder(), "gone")
+        PstrBackGroundPath = PstrBustUpPath
+        PstrBGMPath = PstrBustUpPath
+        PstrSEPath = PstrBustUpPath
+        Dim lfrmPad As frmPad = showPad()
+        Dim lintCounts As New List(Of Integer)
+
+        For Each lobjOpen As Action In New Action() {AddressOf lfrmPad.doInsertLd, AddressOf lfrmPad.doInsertBg, AddressOf lfrmPad.doInsertBGM, AddressOf lfrmPad.doInsertDWave}
+            withModal(lobjOpen, Sub(pForm)
+                                    Dim lobjList As Object = pForm.Controls.Find("lsvFiles", True).Concat(pForm.Controls.Find("lstMIDIMP3", True)).First()
+                                    lintCounts.Add(lobjList.Items.Count)
+                                    pForm.Close()
+                                End Sub)
+        Next
+
+        Assert.Equal({0, 0, 0, 0}, lintCounts)
+    End Sub
+
+    <Fact>
     Public Sub PathBox_GivesRelativePathOnlyWhenCheckedAndBaseIsInThePath()
         Dim lobjForms() As Form = {New frmLd, New frmBg, New frmBGM, New frmDwave}
         Dim lstrCommands() As String = {"ld r,"":a;{0}"", 1", "bg ""{0}"",6,1000", "bgm ""{0}""", "dwave 1, ""{0}"""}
@@ -204,5 +224,12 @@ Public Class DialogTests
         Assert.Equal(1203, PintEncCode)
         Assert.Equal(12, PintFontSize)
         Assert.Equal("euc-jp", PencEncode.WebName)
+
+        '空の文字サイズは保存せず、フォントの参照は保存済みの大きさで開きます
+        withModal(AddressOf lfrmPad.doConfig, Sub(pForm)
+                                                  frmConfig.txtFontSize.Text = ""
+                                                  frmConfig.OK_Button.PerformClick()
+                                              End Sub)
+        Assert.Equal(12, PintFontSize)
     End Sub
 End Class
