@@ -86,11 +86,7 @@ Public Class frmBGM
 
         ' Full paths are kept in the same order as the list items, so a list index is also an
         ' index into FstrPath. Subfolders are searched too.
-        Try
-            FstrPath = Directory.GetFiles(strBasePath, pFilter, SearchOption.AllDirectories)
-        Catch ex As Exception
-            FstrPath = New String() {}
-        End Try
+        FstrPath = getFileList(strBasePath, pFilter)
 
 
         For i = 0 To FstrPath.GetLength(0) - 1

@@ -75,11 +75,7 @@ Public Class frmBg
 
         ' The list item index and the image index both equal the position in FstrPath, and the
         ' selection handlers look paths up by that index, so these must stay aligned.
-        Try
-            FstrPath = System.IO.Directory.GetFiles(FstrBasePath, "*.JPG", IO.SearchOption.AllDirectories)
-        Catch ex As Exception
-            FstrPath = New String() {}
-        End Try
+        FstrPath = getFileList(FstrBasePath, "*.JPG")
         imlFile.ImageSize = New Size(WidthSize, HeightSize)
         lsvFiles.LargeImageList = imlFile
         lsvFiles.Items.Clear()

@@ -80,11 +80,7 @@ Public Class frmDwave
         lstMIDIMP3.Items.Clear()
 
         'WAVE一覧のパスの取得
-        Try
-            FstrPath = Directory.GetFiles(vstrBaseFolderPath, "*.WAV", SearchOption.AllDirectories)
-        Catch ex As Exception
-            FstrPath = New String() {}
-        End Try
+        FstrPath = getFileList(vstrBaseFolderPath, "*.WAV")
 
 
         ' Subfolders are searched too, so the list shows bare names, and two entries can share a

@@ -104,11 +104,7 @@ Public Class frmLd
 
         ' The search goes into subfolders, and the order returned here sets the item and thumbnail
         ' indexes.
-        Try
-            FstrPath = IO.Directory.GetFiles(lstrBasePath, "*.JPG", IO.SearchOption.AllDirectories)
-        Catch ex As Exception
-            FstrPath = New String() {}
-        End Try
+        FstrPath = getFileList(lstrBasePath, "*.JPG")
 
         imlFile.ImageSize = New Size(lintBoxW, lintBoxH)
 

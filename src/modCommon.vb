@@ -163,6 +163,15 @@ Public Module modCommon
         Return File.Exists(pPath)
     End Function
 
+    'フォルダとその下のフォルダから名前の合うファイルを返します(読めないフォルダなら空です)
+    Public Function getFileList(ByVal pFolder As String, ByVal pMask As String) As String()
+        Try
+            Return Directory.GetFiles(pFolder, pMask, SearchOption.AllDirectories)
+        Catch ex As Exception
+            Return New String() {}
+        End Try
+    End Function
+
     'ステータスバーに表示するエンコード名を返します
     Public Function getEncodingString() As String
         Select Case PintEncCode

@@ -225,7 +225,7 @@ Public Class DialogTests
         Assert.Equal(12, PintFontSize)
         Assert.Equal("euc-jp", PencEncode.WebName)
 
-        '空の文字サイズは保存せず、フォントの参照は保存済みの大きさで開きます
+        '空の文字サイズは保存せず、保存済みの大きさを残します
         withModal(AddressOf lfrmPad.doConfig, Sub(pForm)
                                                   frmConfig.txtFontSize.Text = ""
                                                   frmConfig.OK_Button.PerformClick()
