@@ -27,8 +27,8 @@ Public Class frmBg
         
         iRet = dlgOpen.ShowDialog
 
-        ' 1 is DialogResult.OK; any other close leaves the path unchanged.
-        If iRet = 1 Then
+        ' Any other close leaves the path unchanged.
+        If iRet = DialogResult.OK Then
             txtBmpPath.Text = dlgOpen.FileName
         End If
 
