@@ -60,14 +60,14 @@ Public Class frmBg
         Dim HeightSize As Integer       '指定された長さ
         Dim iCnt As Integer
         Dim strFileName As String
-        Dim FstrBasePath As String
+        Dim strBasePath As String
 
 
         ' With no background folder set, the program folder is searched instead.
         if PstrBackGroundPath = "" then        
-            FstrBasePath = Application.StartupPath
+            strBasePath = Application.StartupPath
         else
-            FstrBasePath = PstrBackGroundPath       
+            strBasePath = PstrBackGroundPath       
         end if
         
         WidthSize = 100
@@ -75,7 +75,7 @@ Public Class frmBg
 
         ' The list item index and the image index both equal the position in FstrPath, and the
         ' selection handlers look paths up by that index, so these must stay aligned.
-        FstrPath = getFileList(FstrBasePath, "*.JPG")
+        FstrPath = getFileList(strBasePath, "*.JPG")
         imlFile.ImageSize = New Size(WidthSize, HeightSize)
         lsvFiles.LargeImageList = imlFile
         lsvFiles.Items.Clear()
@@ -102,22 +102,22 @@ Public Class frmBg
     End Sub
 
     Public Sub createCommand()
-        Dim FstrCommand(1) As String
-        Dim FstrPath As String
+        Dim strCommand(1) As String
+        Dim strPath As String
 
-        FstrCommand(0) = "bg """
+        strCommand(0) = "bg """
         ' Use the relative form only when the base folder is set and appears in the path. The
         ' empty check matters because InStr finds an empty string, and replacing "\" alone would
         ' strip every separator. For example, base C:\game and file C:\game\bg\a.jpg give
         ' bg\a.jpg.
         If chkPath.Checked = True And InStr(txtBmpPath.Text,PstrBasePath) <> 0 And PstrBasePath <> "" Then
-            FstrPath = txtBmpPath.Text.Replace(PstrBasePath & "\", "")
+            strPath = txtBmpPath.Text.Replace(PstrBasePath & "\", "")
         Else
-            FstrPath = txtBmpPath.Text
+            strPath = txtBmpPath.Text
         End If
-        FstrCommand(1) = FstrPath & """"
+        strCommand(1) = strPath & """"
        
-        txtCommand.Text = FstrCommand(0) & FstrCommand(1) & ",6,1000"
+        txtCommand.Text = strCommand(0) & strCommand(1) & ",6,1000"
      End Sub
 
     Private Sub txtBmpPath_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtBmpPath.TextChanged
