@@ -48,7 +48,7 @@ Public Class frmBGM
 
     Private Sub btnRef_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnRef.Click
 
-        Dim lngRtn As Integer
+        Dim intRtn As Integer
 
 
         dlgOpen.Filter = "MP3|*.MP3|MIDI|*.MID"
@@ -58,9 +58,9 @@ Public Class frmBGM
             dlgOpen.InitialDirectory = PstrBGMPath
         End If
 
-        lngRtn = dlgOpen.ShowDialog
+        intRtn = dlgOpen.ShowDialog
 
-        If lngRtn = DialogResult.OK Then
+        If intRtn = DialogResult.OK Then
             txtBmpPath.Text = dlgOpen.FileName
         End If
 
@@ -128,7 +128,7 @@ Public Class frmBGM
 
     Private Sub lstMIDIMP3_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles lstMIDIMP3.DoubleClick
 
-        Dim lngIndex As Integer
+        Dim intIndex As Integer
         Dim strMP3 As String
 
         ' A double-click while playing only stops playback; the next double-click starts the
@@ -138,13 +138,13 @@ Public Class frmBGM
             FbooPlaying = False
         Else
 
-            lngIndex = lstMIDIMP3.SelectedIndex
-            If lngIndex < 0 Then
+            intIndex = lstMIDIMP3.SelectedIndex
+            If intIndex < 0 Then
                 Exit Sub
             End If
             ' The list and FstrPath are filled in the same order, so the selected index picks the
             ' matching full path.
-            strMP3 = FstrPath(lngIndex)
+            strMP3 = FstrPath(intIndex)
 
             Femp3Player = New EasyMp3.EasyMP3(strMP3)
             Femp3Player.MP3Play()
@@ -155,14 +155,14 @@ Public Class frmBGM
 
     Private Sub lstMIDIMP3_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lstMIDIMP3.SelectedIndexChanged
 
-        Dim lngIndex As Integer
+        Dim intIndex As Integer
 
 
-        lngIndex = lstMIDIMP3.SelectedIndex
-        If lngIndex < 0 Then
+        intIndex = lstMIDIMP3.SelectedIndex
+        If intIndex < 0 Then
             Exit Sub
         End If
-        txtBmpPath.Text = FstrPath(lngIndex)
+        txtBmpPath.Text = FstrPath(intIndex)
 
         createCommand()
 
